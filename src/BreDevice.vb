@@ -53,7 +53,7 @@ Public Class BreDevice
     End Sub
 
     Protected Overrides Sub sn_aendern(ByVal sn_neu As String)
-        If o_stoarage.b_selected Then
+        If o_stoarage.selected Then
             o_stoarage.alles_geaendert(False)
         End If
     End Sub

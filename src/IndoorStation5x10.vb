@@ -13,7 +13,7 @@ Public Class IndoorStation5x10
         ' CShort throws an OverflowException if l_modell is outside the Short range.
         modell = CShort(l_modell)
         olddevice.copyfields(Me)
-        s_version = CStr(olddevice.version)
+        s_version = CStr(olddevice.s_version)
 
         ' A modell outside 0 to 15 leaves name, class and lenght1 as they were before this block.
         If modell = 0 Then
@@ -184,7 +184,7 @@ Public Class IndoorStation5x10
     End Sub
 
     Protected Overrides Sub sn_aendern(ByVal sn_neu As String)
-        If o_stoarage.b_selected = True Then
+        If o_stoarage.selected = True Then
             Select Case modell
                 Case 1, 2, 3
                     ' Models 1, 2 and 3 get the new serial number, but standard() writes it only

@@ -9,7 +9,7 @@
         modell = CShort(l_modell)
         olddevice.copyfields(Me)
         ' The new object takes over the version of the device passed in.
-        s_version = olddevice.version    '    aktuelle version einschreiben
+        s_version = olddevice.s_version    '    aktuelle version einschreiben
         ' Only models 0 to 8 set a name, class and memory length; for any other value these keep
         ' the values they already had.
         If modell = 0 Then
@@ -115,7 +115,7 @@
 
 
     Protected Overrides Sub sn_aendern(ByVal sn_neu As String)
-        If o_stoarage.b_selected Then
+        If o_stoarage.selected Then
             o_stoarage.alles_geaendert(False)
         End If
 

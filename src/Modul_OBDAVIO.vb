@@ -404,7 +404,7 @@ Module Modul_OBDAVIO
                     Case "410" 'IS Main Web PDT-Main AS Buskopf M-Bus
                         ' Code "410" always passes the fixed 4095 where "420" passes the parsed
                         ' firmware value.
-                        Dim pdt As New TkmIsDevice(device, 1, 4095)  ' TKMis01
+                        Dim pdt As New BelsavexIsDevice(device, 1, 4095)  ' TKMis01
                         project.geraeteliste.Remove(seriennummer)
                         project.geraeteliste.Add(pdt, seriennummer)
                         pdt.erkannt = True
@@ -412,7 +412,7 @@ Module Modul_OBDAVIO
                         ' fw_version is read as hex text. For example "1A" becomes 26. Text that
                         ' is empty or not hex throws an InvalidCastException, and the list is left
                         ' unchanged.
-                        Dim pdt As New TkmIsDevice(device, 2, CInt("&H" & fw_version))
+                        Dim pdt As New BelsavexIsDevice(device, 2, CInt("&H" & fw_version))
                         project.geraeteliste.Remove(seriennummer)
                         project.geraeteliste.Add(pdt, seriennummer)
                         pdt.erkannt = True
@@ -784,7 +784,7 @@ Module Modul_OBDAVIO
                         AMI11110.erkannt = True
                         '== Audio ============================================================
                     Case "480" 'AS-Main
-                        Dim AS_Main As New TkmAsDevice(device, "TKM AS", 1)
+                        Dim AS_Main As New BelsavexAsDevice(device, "TKM AS", 1)
                         project.geraeteliste.Remove(seriennummer)
                         project.geraeteliste.Add(AS_Main, seriennummer)
                         AS_Main.erkannt = True
@@ -794,7 +794,7 @@ Module Modul_OBDAVIO
                         project.geraeteliste.Add(AS_Main, seriennummer)
                         AS_Main.erkannt = True
                     Case "4C0" 'TKMas01
-                        Dim AS_Main As New TkmAsDevice(device, "TKM ASV", 2)
+                        Dim AS_Main As New BelsavexAsDevice(device, "TKM ASV", 2)
                         project.geraeteliste.Remove(seriennummer)
                         project.geraeteliste.Add(AS_Main, seriennummer)
                         AS_Main.erkannt = True

@@ -5,7 +5,7 @@ Public myType As Short = 0
         myType = type
         Hersteller = 1
         olddevice.copyfields(Me)
-        s_version = olddevice.version
+        s_version = olddevice.s_version
         ' Any type other than 0 or 1 keeps whatever s_name copyfields brought over.
         Select Case myType
             Case 0
@@ -46,7 +46,7 @@ Public myType As Short = 0
     End Sub
 
     Protected Overrides Sub sn_aendern(ByVal sn_neu As String)
-        If o_stoarage.b_selected Then
+        If o_stoarage.selected Then
             o_stoarage.alles_geaendert(False)
         End If
     End Sub

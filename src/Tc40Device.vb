@@ -1,0 +1,27 @@
+''' <summary>Indoor station model: TC40 / TC40V2, or with video VTC40 / VTC42V2 (version 2 is the V2 model).</summary>
+<Serializable()>
+Public Class Tc40Device
+    Inherits obdavio_device
+    Public video As Boolean
+    Public version As Integer
+
+    Public Sub New(ByVal olddevice As obdavio_device, ByVal l_video As Boolean, ByVal l_version As Integer)
+        olddevice.copyfields(Me)
+        video = l_video
+        version = l_version
+        If l_video Then
+            If l_version = 2 Then
+                s_name = Vtc42Code & ":"
+            Else
+                s_name = Vtc40Code & ":"
+            End If
+        Else
+            If l_version = 2 Then
+                s_name = Tc40V2Code & ":"
+            Else
+                s_name = Tc40Code & ":"
+            End If
+        End If
+        i_treenode = 0
+    End Sub
+End Class

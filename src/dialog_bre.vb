@@ -1,0 +1,3 @@
+Public Class dialog_bre
+    Inherits dialog_speicher(Of BreDevice)
+End Class

@@ -1,0 +1,3 @@
+Public Class dialog_cpak
+    Inherits dialog_speicher(Of cpakl)
+End Class

@@ -1,0 +1,3 @@
+Public Class dialog_ivh3222
+    Inherits dialog_speicher(Of Vtch50Device)
+End Class

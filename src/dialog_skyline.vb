@@ -1,0 +1,3 @@
+Public Class dialog_skyline
+    Inherits dialog_speicher(Of skyline)
+End Class
