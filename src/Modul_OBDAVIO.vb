@@ -1338,11 +1338,11 @@ Module Modul_OBDAVIO
         Return s
     End Function
     ''' <summary>
-    ''' Maps one hex digit to four bits, for example "A" to "1010". Under Option Compare Text, "a"
+    ''' Maps one hex digit to four bits, for example "A" to "1010". The digit is upper-cased, so "a"
     ''' matches too. "F" and any character that is not a hex digit fall through to "1111".
     ''' </summary>
     Public Function hex2bin(ByVal l_hex As Char) As String
-        Select Case l_hex
+        Select Case Char.ToUpper(l_hex)
             Case "0"
                 Return "0000"
             Case "1"
