@@ -1,6 +1,6 @@
 ''' <summary>
-''' Mono never raises SerialPort.DataReceived: under Mono this poller raises it whenever bytes wait
-''' to be read. On .NET it does nothing.
+''' Mono never raises SerialPort.DataReceived: under Mono this poller raises it whenever new bytes
+''' have arrived, as .NET does. On .NET it does nothing.
 ''' </summary>
 Public Class SerialPortPoller
     Private ReadOnly port As SerialPort
@@ -16,11 +16,13 @@ Public Class SerialPortPoller
     End Sub
 
     Private Sub pollen()
-        Dim ausloesen As Reflection.MethodInfo = GetType(SerialPort).GetMethod("OnDataReceived", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+        Dim ausloesen As Reflection.MethodInfo = GetType(SerialPort).GetMethod("OnDataReceived", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance, Nothing, New Type() {GetType(SerialDataReceivedEventArgs)}, Nothing)
         Dim argumente As Object = Activator.CreateInstance(GetType(SerialDataReceivedEventArgs), Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance, Nothing, New Object() {SerialData.Chars}, Nothing)
+        Dim gelesen As Integer = 0
         While laeuft
             Try
-                If port.IsOpen AndAlso port.BytesToRead > 0 Then ausloesen.Invoke(port, New Object() {argumente})
+                If port.IsOpen AndAlso port.BytesToRead > gelesen Then ausloesen.Invoke(port, New Object() {argumente})
+                gelesen = If(port.IsOpen, port.BytesToRead, 0)
             Catch ex As Exception
             End Try
             Threading.Thread.Sleep(20)

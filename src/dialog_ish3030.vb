@@ -22,6 +22,7 @@ Public Class dialog_ish3030
         pruefmode.SP_Testing.PortName = form_main.bus_port()
         Try
             pruefmode.SP_Testing.Open()
+            pruefmode.SP_Testing.DiscardInBuffer()
         Catch ex As Exception
             MessageBox.Show(set_string(445, "Gerät nicht gefunden"))
             Exit Sub

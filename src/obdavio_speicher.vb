@@ -156,6 +156,7 @@ Public Class obdavio_speicher
         Dim gelesen As New Dictionary(Of Integer, String)
         Try
             port.Open()
+            port.DiscardInBuffer()
             Dim hexserial As String = Modul_OBDAVIO.Right("00000" & Hex(CInt(geraet.serialnumber)), 5)
             For Each seite As Integer In seiten()
                 port.Write(Chr(1) & " " & "R" & hexserial & seite.ToString("X2") & laenge(seite).ToString("X2") & Chr(4))
