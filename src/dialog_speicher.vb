@@ -31,5 +31,6 @@ Public Class dialog_speicher(Of T As obdavio_device)
             Next
         Next
         tb_speicher.Text = zeilen.ToString
+        tb_speicher.Select(0, 0)
     End Sub
 End Class
