@@ -8,14 +8,10 @@ Public Class BusTests
     Private ReadOnly bus As Process
 
     Public Sub New()
-        Dim ordner As String = Application.StartupPath
-        While Not File.Exists(Path.Combine(ordner, "stubs", "start-bus.sh"))
-            ordner = Path.GetDirectoryName(ordner)
-        End While
         Dim seite0 As String = Path.Combine(Path.GetTempPath(), "bus12345.eep")
         File.WriteAllBytes(seite0, Enumerable.Range(0, 64).Select(Function(i) CByte(i)).ToArray())
         bus = New Process()
-        bus.StartInfo = New ProcessStartInfo("bash", """" & Path.Combine(ordner, "stubs", "start-bus.sh") & """ --code 0123456789ABCDEF0123456789ABCDEF 12345=" & seite0) With {
+        bus.StartInfo = New ProcessStartInfo("bash", """" & repo_pfad("stubs", "start-bus.sh") & """ --code 0123456789ABCDEF0123456789ABCDEF 12345=" & seite0) With {
             .WorkingDirectory = Application.StartupPath, .UseShellExecute = False, .RedirectStandardOutput = True, .RedirectStandardError = True}
         bus.Start()
         bus.BeginErrorReadLine()

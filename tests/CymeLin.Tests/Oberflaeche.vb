@@ -45,6 +45,15 @@ Friend Module Oberflaeche
         Return projekt
     End Function
 
+    ''' <summary>A file of the repository, found above the test folder.</summary>
+    Public Function repo_pfad(ByVal ParamArray teile() As String) As String
+        Dim ordner As String = Application.StartupPath
+        While Not File.Exists(Path.Combine(ordner, "tests", "run.sh"))
+            ordner = Path.GetDirectoryName(ordner)
+        End While
+        Return Path.Combine({ordner}.Concat(teile).ToArray())
+    End Function
+
     Public Function startpfad(ByVal datei As String) As String
         Return Application.StartupPath & datei
     End Function

@@ -52,20 +52,10 @@ Public Class StartTests
 
     <Fact>
     Public Sub StartOpensTheProjectFileWithItsDevicesUnderTheirGroups()
-        Dim projekt As New obdavio_project With {.s_name = "Haus"}
-        Dim roh As New obdavio_device With {.serialnumber = "12345"}
-        projekt.geraeteliste.Add(New Ish3030Configurator(roh, 1), "12345")
-        roh.serialnumber = "777"
-        projekt.geraeteliste.Add(New BreDevice(roh, "BRE2-SG"), "777")
-        Dim datei As String = Path.GetTempFileName()
-        Using strom As New FileStream(datei, FileMode.Create)
-            Call New BinaryFormatter().Serialize(strom, projekt)
-        End Using
-
-        Dim bericht As String = starten(False, datei)
+        Dim bericht As String = starten(False, repo_pfad("tests", "Beispielprojekt.dat"))
 
         Assert.Contains("StartInfo: ", bericht)
-        Assert.Contains("Haus" & vbCrLf & "  Innenstation" & vbCrLf & "    TC50: 12345" & vbCrLf & "  Funktionserweiterungen" & vbCrLf & "    BRE2-SG: 777", bericht.Replace(vbLf, vbCrLf).Replace(vbCr & vbCrLf, vbCrLf))
+        Assert.Contains(String.Join(vbLf, "Beispiel", "  Innenstation", "    TC50: 12345", "    VTC60: 5001", "  Außenstation", "    3 Taster Tastenmodul: 77", "    AMI11110: 900", "  Funktionserweiterungen", "    BRE2-SG: 777"), bericht.Replace(vbCr, ""))
         Assert.Contains("port: COM1", bericht)
         Assert.Contains("firstBoot: False, lang: de", bericht)
     End Sub
