@@ -2,11 +2,9 @@
 <Serializable()>
 Public Class Asx1300Device
     Inherits obdavio_device
-    Public nummer As Integer
 
     Public Sub New(ByVal olddevice As obdavio_device, ByVal l_nummer As Integer)
         olddevice.copyfields(Me)
-        nummer = l_nummer
         s_name = "ASX1300" & l_nummer & ":"
         i_treenode = 1
     End Sub

@@ -2,11 +2,9 @@
 <Serializable()>
 Public Class Fbi6119Device
     Inherits obdavio_device
-    Public typ As Integer
 
     Public Sub New(ByVal olddevice As obdavio_device, ByVal l_typ As Integer)
         olddevice.copyfields(Me)
-        typ = l_typ
         Select Case l_typ
             Case 2
                 s_name = Fbi6122Code & ":"

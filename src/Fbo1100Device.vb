@@ -2,11 +2,9 @@
 <Serializable()>
 Public Class Fbo1100Device
     Inherits obdavio_device
-    Public typ As Integer
 
     Public Sub New(ByVal olddevice As obdavio_device, ByVal l_typ As Integer, ByVal l_modell As Integer)
         olddevice.copyfields(Me)
-        typ = l_typ
         Select Case l_typ
             Case 0
                 s_name = Fbo1100Typ4Code & ":"

@@ -2,11 +2,9 @@
 <Serializable()>
 Public Class PakDevice
     Inherits obdavio_device
-    Public typ As Integer
 
     Public Sub New(ByVal olddevice As obdavio_device, ByVal l_typ As Integer)
         olddevice.copyfields(Me)
-        typ = l_typ
         Select Case l_typ
             Case 0
                 s_name = PakTag & ":"

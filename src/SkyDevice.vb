@@ -2,11 +2,9 @@
 <Serializable()>
 Public Class SkyDevice
     Inherits obdavio_device
-    Public modell As Integer
 
     Public Sub New(ByVal olddevice As obdavio_device, ByVal l_modell As Integer)
         olddevice.copyfields(Me)
-        modell = l_modell
         Select Case l_modell
             Case 2221
                 s_name = Ivw2221Code & ":"

@@ -2,13 +2,9 @@
 <Serializable()>
 Public Class Tc40Device
     Inherits obdavio_device
-    Public video As Boolean
-    Public version As Integer
 
     Public Sub New(ByVal olddevice As obdavio_device, ByVal l_video As Boolean, ByVal l_version As Integer)
         olddevice.copyfields(Me)
-        video = l_video
-        version = l_version
         If l_video Then
             If l_version = 2 Then
                 s_name = Vtc42Code & ":"

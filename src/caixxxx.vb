@@ -2,11 +2,9 @@
 <Serializable()>
 Public Class caixxxx
     Inherits obdavio_device
-    Public nummer As Integer
 
     Public Sub New(ByVal olddevice As obdavio_device, ByVal l_nummer As Integer)
         olddevice.copyfields(Me)
-        nummer = l_nummer
         Select Case l_nummer
             Case 0
                 s_name = Cai1000Code & ":"

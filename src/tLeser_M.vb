@@ -2,11 +2,9 @@
 <Serializable()>
 Public Class tLeser_M
     Inherits obdavio_device
-    Public version As Integer
 
     Public Sub New(ByVal olddevice As obdavio_device, ByVal l_version As Integer)
         olddevice.copyfields(Me)
-        version = l_version
         Select Case l_version
             Case 1
                 s_name = _tPAKL_M & ":"

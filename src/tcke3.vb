@@ -2,10 +2,8 @@
 <Serializable()>
 Public Class tcke3
     Inherits obdavio_device
-    Public nummer As Short
 
     Public Sub New(ByVal parent As obdavio_device, ByVal l_nummer As Short)
-        nummer = l_nummer
         s_name = ExpanderTcke3Code & " " & l_nummer & ":"
         i_treenode = 1
     End Sub
