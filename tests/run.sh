@@ -8,8 +8,12 @@ dotnet build "$root/stubs/BusStandIn/BusStandIn.vbproj" -nologo -v q
 dotnet build "$root/tests/CymeLin.Tests/CymeLin.Tests.vbproj" -c Release -nologo -v q
 cd "$root/tests/CymeLin.Tests/bin/Release/net48"
 set +e
-LD_PRELOAD="$root/stubs/libptyshim.so" MONO_IOMAP=all xvfb-run -a mono CymeLin.Tests.exe -noColor | tee test.log
-rc=${PIPESTATUS[0]}
+for try in 1 2; do
+  LD_PRELOAD="$root/stubs/libptyshim.so" MONO_IOMAP=all xvfb-run -a mono CymeLin.Tests.exe -noColor | tee test.log
+  rc=${PIPESTATUS[0]}
+  # Mono 6.8 has been seen to abort inside the runner's own timer; such a run is tried once more.
+  grep -qE "Total: [0-9]+" test.log && break
+done
 set -e
 summary=$(grep -E "Total: [0-9]+" test.log | tail -1)
 total=$(sed -E 's/.*Total: ([0-9]+).*/\1/' <<<"$summary")
