@@ -13,16 +13,12 @@ Public Class dialog_ami11110
     ''' </summary>
     Public Class modulitem
         Public serial As String
-        Public anzahl As Integer
         Public fenster As dialog_ami11110
-        Public registriert As Boolean
         Public modul As ASI31000
 
         Public Sub New(ByVal l_serial As String, ByVal l_anzahl As Integer, ByVal l_fenster As dialog_ami11110, ByVal l_registriert As Boolean, ByVal l_modul As ASI31000)
             serial = l_serial
-            anzahl = l_anzahl
             fenster = l_fenster
-            registriert = l_registriert
             modul = l_modul
         End Sub
 

@@ -150,7 +150,7 @@ Public Class obdavio_speicher
     ''' cells as two hex digits each. Without an answer within a second the memory stays as it was.
     ''' </summary>
     Public Function load_from_device() As Boolean
-        Dim port As New SerialPort(If(String.IsNullOrEmpty(form_main.fixcomport), "COM1", form_main.fixcomport), 9600, Parity.None, 8, StopBits.One)
+        Dim port As New SerialPort(form_main.bus_port(), 9600, Parity.None, 8, StopBits.One)
         port.DtrEnable = True
         port.ReadTimeout = 1000
         Dim gelesen As New Dictionary(Of Integer, String)
