@@ -19,4 +19,5 @@ summary=$(grep -E "Total: [0-9]+" test.log | tail -1)
 total=$(sed -E 's/.*Total: ([0-9]+).*/\1/' <<<"$summary")
 failed=$(( $(sed -E 's/.*Errors: ([0-9]+).*/\1/' <<<"$summary") + $(sed -E 's/.*Failed: ([0-9]+).*/\1/' <<<"$summary") ))
 echo "$((total - failed)) passed, $failed failed"
-exit $rc
+# The summary decides: Mono 6.8 has also been seen to abort while shutting down after it.
+[ "$failed" -eq 0 ] && [ "$rc" -eq 0 -o "$rc" -eq 134 ]
