@@ -8,6 +8,8 @@ Public Class Programmlauf
 
     Public Function starten(ByVal languser As Boolean, ByVal args() As String) As String
         Einstellungen.languser = languser
+        ' A first start's Upgrade reloads the saved settings, so the run with the user's texts is a later start.
+        Einstellungen.firstBoot = Not languser
         Dim bericht As New Text.StringBuilder
         mit_fenstern(Sub() Start_Up_Modul.Main(args),
                      Sub(fenster)
