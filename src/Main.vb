@@ -33,10 +33,12 @@ Module Start_Up_Modul
 
                 Else
                     Dim objectFormatter As New BinaryFormatter
+                    objectFormatter.Binder = New ProjektBinder
                     Dim LS_project As obdavio_project
-                    Dim io As New FileStream(sDataFile, FileMode.Open)
-                    LS_project = objectFormatter.Deserialize(io)
-                    io.Close()
+                    Using io As New FileStream(sDataFile, FileMode.Open)
+                        LS_project = objectFormatter.Deserialize(io)
+                        io.Close()
+                    End Using
                     form_main.o_projektliste.Add(LS_project, LS_project.s_name)
                     form_main.UpdateTree(False)
                     LS_project.datei = sDataFile
@@ -44,6 +46,7 @@ Module Start_Up_Modul
                 End If
 
             Catch ex As Exception
+                MessageBox.Show(ex.Message)
             End Try
 
         End If

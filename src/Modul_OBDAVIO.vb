@@ -583,6 +583,12 @@ Module Modul_OBDAVIO
                     Case "080", "081", "082", "083", "084", "085", "086", "087"
                         device.i_treenode = 0
                         Dim isw5x10 As New IndoorStation5x10(device, 7)
+                        Select Case Kennung
+                            Case "086"
+                                isw5x10.s_name = isw5x10.s_name.Replace(":", "+SmartStick:")
+                            Case "087"
+                                isw5x10.s_name = isw5x10.s_name.Replace(":", "+FFL2200:")
+                        End Select
                         project.geraeteliste.Remove(seriennummer)
                         project.geraeteliste.Add(isw5x10, seriennummer)
                         isw5x10.erkannt = True

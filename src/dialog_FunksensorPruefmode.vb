@@ -11,9 +11,10 @@ Public Class dialog_FunksensorPruefmode
     Public funkfingerprotokoll As String = ""
     Private protokoll1 As String : Private protokoll2 As String : Private protokoll3 As String : Private protokoll4 As String
     Private asiambus As Object = False
+    Private fehler As String = ""
     ''' <summary>
     ''' Runs on the serial port's worker thread; the flags and strings it sets are read by Timer1 on
-    ''' the UI thread. Any exception ends reading silently.
+    ''' the UI thread. Any exception ends reading, and Timer1 then shows its message.
     ''' </summary>
     Private Sub SP_Testing_DataReceived(ByVal sender As Object, ByVal e As System.IO.Ports.SerialDataReceivedEventArgs) Handles SP_Testing.DataReceived
 
@@ -79,7 +80,7 @@ Public Class dialog_FunksensorPruefmode
                 End Select
             End While
         Catch ex As Exception
-
+            fehler = ex.Message
         End Try
     End Sub
 
@@ -104,6 +105,14 @@ Public Class dialog_FunksensorPruefmode
     End Sub
 
     Private Sub Timer1_Tick(sender As Object, e As EventArgs) Handles Timer1.Tick
+        ' A fault while reading ends the wait with its message instead of a cancel after ten ticks.
+        If fehler <> "" Then
+            Timer1.Stop()
+            MessageBox.Show(fehler)
+            Me.DialogResult = System.Windows.Forms.DialogResult.Abort
+            Me.Close()
+            Exit Sub
+        End If
         ' One step per 1000 ms tick, Maximum 10, so about ten seconds before cancelling.
         If ProgressBar1.Value < 10 And getAll = False Then
             ProgressBar1.PerformStep()

@@ -24,6 +24,12 @@ Public Class dialog_add_device
             Exit Sub
         End If
 
+        ' Switching the category empties the model list but leaves OK enabled.
+        If ListBox2.SelectedItems.Count = 0 Then
+            MessageBox.Show(set_string(13, "Gerät wählen:"))
+            Exit Sub
+        End If
+
         Dim gerät As New obdavio_device
         Dim projekt As obdavio_project
 
@@ -1564,8 +1570,8 @@ Public Class dialog_add_device
     End Sub
 
     ''' <summary>
-    ''' Only ever enables OK and never turns it off again, so OK_Button_Click repeats the project
-    ''' and serial checks itself. VB And evaluates every operand here.
+    ''' Only ever enables OK and never turns it off again, so OK_Button_Click repeats the project,
+    ''' serial and model checks itself. VB And evaluates every operand here.
     ''' </summary>
     Private Sub OK_aktivieren()
         If Seriennummer1.Text <> "" And ListBox2.SelectedItems.Count = 1 And lb_projekt.SelectedItems.Count = 1 And (rb_aussenstation.Enabled = True Or rb_Innenstation.Enabled = True) Then

@@ -49,7 +49,7 @@ Public Class GeraetHinzufuegenTests
     End Sub
 
     <Fact>
-    Public Sub TheDialogRefusesNoProjectAnEmptySerialAndAPresentSerial()
+    Public Sub TheDialogRefusesNoProjectAnEmptySerialAPresentSerialAndNoModel()
         Dim projekt As obdavio_project = neues_projekt("Haus")
         projekt.geraeteliste.Add(New obdavio_device With {.serialnumber = "42"}, "42")
         Dim dialog As dialog_add_device = dialog_oeffnen()
@@ -61,6 +61,9 @@ Public Class GeraetHinzufuegenTests
         Assert.Equal({"Bitte eine Seriennummer eintragen"}, mit_fenstern(AddressOf dialog.OK_Button.PerformClick))
         dialog.Seriennummer1.Text = "42"
         Assert.Equal({"Seriennummer bereits vorhanden"}, mit_fenstern(AddressOf dialog.OK_Button.PerformClick))
+        dialog.rb_aussenstation.Checked = True
+        dialog.Seriennummer1.Text = "43"
+        Assert.Equal({"Gerät wählen:"}, mit_fenstern(AddressOf dialog.OK_Button.PerformClick))
         Assert.Equal(1, projekt.geraeteliste.Count)
         dialog.Close()
     End Sub
