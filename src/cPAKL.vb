@@ -32,28 +32,28 @@ Public Class cpakl
     End Function
     Public Overrides Sub standard()
         o_stoarage.load_standard(Application.StartupPath & "\OBDAVIO Geraete\cPAKL\cpakl.eep", "leer", "leer", "leer", "leer", "leer", "leer", "leer", "leer", "leer")
-        o_stoarage.set_byte(0, CStr(6), 0, False)
+        o_stoarage.set_byte(0, 6, 0, False)
     End Sub
     ''' <summary>
     ''' Returns 0 when no entry in the eight pages has bit 7 set.
     ''' </summary>
     Public Function freierplatz() As Integer
-        Dim lulla As Integer = 1
-        Dim altea As Integer
-        Dim altpos As Integer
-        For altea = 0 To 7
-            For altpos = 0 To 248 Step 8
+        Dim platz As Integer = 1
+        Dim seite As Integer
+        Dim position As Integer
+        For seite = 0 To 7
+            For position = 0 To 248 Step 8
                 ' Offsets 0 to 24 of page 0 are skipped, so numbering starts at 1 at page 0 offset
                 ' 32. Page 0 then holds 28 slots, so page 1 offset 0 is slot 29.
-                If altea = 0 And altpos = 0 Then
-                    altpos = 32
+                If seite = 0 And position = 0 Then
+                    position = 32
                 End If
-                If o_stoarage.get_bit(altea, CStr(altpos), 7) = True Then
-                    o_stoarage.set_byte(altea, CStr(altpos), 64, True)
-                    freierplatz = lulla
+                If o_stoarage.get_bit(seite, position, 7) = True Then
+                    o_stoarage.set_byte(seite, position, 64, True)
+                    freierplatz = platz
                     Exit Function
                 End If
-                lulla = lulla + 1
+                platz = platz + 1
             Next
         Next
 
