@@ -13,7 +13,7 @@ Public Class IndoorStation5x10
         ' CShort throws an OverflowException if l_modell is outside the Short range.
         modell = CShort(l_modell)
         olddevice.copyfields(Me)
-        s_version = CStr(olddevice.s_version)
+        s_version = olddevice.s_version
 
         ' A modell outside 0 to 15 leaves name, class and lenght1 as they were before this block.
         If modell = 0 Then
@@ -128,7 +128,7 @@ Public Class IndoorStation5x10
         End If
         ' If the first byte's hex text starts with "5", the window is not shown and False is
         ' returned, even after a good read from the device.
-        If o_stoarage.get_byte_hex(0, CStr(0)).StartsWith("5") Then
+        If o_stoarage.get_byte_hex(0, 0).StartsWith("5") Then
             MessageBox.Show("dieser Typ Innenstation kann nicht modifiziert werden")
             show_me = False
             Exit Function
@@ -142,21 +142,21 @@ Public Class IndoorStation5x10
         Select Case modell
             Case 0
                 o_stoarage.load_standard(Application.StartupPath & "\OBDAVIO Geraete\ISW5x10\isw5010.eep")
-                o_stoarage.set_byte(0, CStr(24), 0)
+                o_stoarage.set_byte(0, 24, 0)
             Case 1
                 o_stoarage.load_standard(Application.StartupPath & "\OBDAVIO Geraete\ISW5x10\ivw5110.eep")
                 ' The serial number fills 20 bits starting at bit 3 of cell 45, and it is written
                 ' before alles_unveraendert is called.
-                o_stoarage.set_bits(0, CStr(45), 3, Modul_OBDAVIO.Dec2Bin(serialnumber), 20)
+                o_stoarage.set_bits(0, 45, 3, Modul_OBDAVIO.Dec2Bin(serialnumber), 20)
                 o_stoarage.alles_unveraendert()
-                o_stoarage.set_byte(0, CStr(24), 0)
+                o_stoarage.set_byte(0, 24, 0)
                 ' 10 is 0x0A, so bit 7 is clear and the factory default for model 1 leaves privacy
                 ' mode off.
-                o_stoarage.set_byte(0, CStr(23), 10)  ' Hörtonlautstärke
+                o_stoarage.set_byte(0, 23, 10)  ' Hörtonlautstärke
             Case 2
                 o_stoarage.load_standard(Application.StartupPath & "\OBDAVIO Geraete\ISW5x10\ivw5210.eep")
-                o_stoarage.set_cell_unchangeable(0, CStr(28))
-                o_stoarage.set_bits(0, CStr(45), 3, Modul_OBDAVIO.Dec2Bin(serialnumber), 20)
+                o_stoarage.set_cell_unchangeable(0, 28)
+                o_stoarage.set_bits(0, 45, 3, Modul_OBDAVIO.Dec2Bin(serialnumber), 20)
                 o_stoarage.alles_unveraendert()
             Case 3
                 o_stoarage.load_standard(Application.StartupPath & "\OBDAVIO Geraete\ISW5x10\isw5020.eep")
@@ -166,12 +166,12 @@ Public Class IndoorStation5x10
                 o_stoarage.load_standard(Application.StartupPath & "\OBDAVIO Geraete\ISW5x10\isw6031.eep")
             Case 12
                 o_stoarage.load_standard(Application.StartupPath & "\OBDAVIO Geraete\ISW5x10\ivw6511.eep")
-                o_stoarage.set_cell_unchangeable(0, CStr(46))
-                o_stoarage.set_cell_unchangeable(0, CStr(47))
+                o_stoarage.set_cell_unchangeable(0, 46)
+                o_stoarage.set_cell_unchangeable(0, 47)
             Case 8, 10, 15
                 o_stoarage.load_standard(Application.StartupPath & "\OBDAVIO Geraete\ISW5x10\ivw7510.eep")
-                o_stoarage.set_cell_unchangeable(0, CStr(46))
-                o_stoarage.set_cell_unchangeable(0, CStr(47))
+                o_stoarage.set_cell_unchangeable(0, 46)
+                o_stoarage.set_cell_unchangeable(0, 47)
         End Select
         If s70_led_function_button Then
             ' Page 6 is loaded for every model with the function button. The page-13 file below is
@@ -189,7 +189,7 @@ Public Class IndoorStation5x10
                 Case 1, 2, 3
                     ' Models 1, 2 and 3 get the new serial number, but standard() writes it only
                     ' for models 1 and 2.
-                    o_stoarage.set_bits(0, CStr(45), 3, Modul_OBDAVIO.Dec2Bin(sn_neu), 20)
+                    o_stoarage.set_bits(0, 45, 3, Modul_OBDAVIO.Dec2Bin(sn_neu), 20)
             End Select
             o_stoarage.alles_geaendert(False)
         End If
@@ -205,7 +205,7 @@ Public Class IndoorStation5x10
             End If
         End If
     End Sub
-    Public Sub EnableGdprMode() Implements Itcs_dsgvo.dsgvoOn
+    Public Sub dsgvoOn() Implements Itcs_dsgvo.dsgvoOn
         If (modell = 1 Or modell = 2) AndAlso o_stoarage.get_bit(0, "23", 7) = False Then
             ' OR with &H80 sets bit 7 and keeps bits 0 to 6, so 0x0A becomes 0x8A. Nothing is
             ' written if the flag is already set.
