@@ -3,7 +3,7 @@
 
     Public loadSidesFromDatabase As Boolean = False
 
-    Overloads Overrides Function show_me() As Boolean
+    Public Overrides Function show_me() As Boolean
         Dim DIALOG As New dialog_cai2000
         DIALOG.myowner = Me
         set_mdi_client(DIALOG)

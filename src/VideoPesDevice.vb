@@ -25,7 +25,7 @@ Public Class VideoPesDevice
             If Me.tasten > 0 Then
                 ' Example: 3 keys gives (3+2)*2 = 10; above 125 keys the Byte conversion
                 ' overflows.
-                Me.o_stoarage.set_byte(0, "124", CType((Me.tasten + 2) * 2, Byte), False)
+                Me.o_stoarage.set_byte(0, "124", (Me.tasten + 2) * 2, False)
             Else
                 ' Zero or negative key counts store 4, matching zero keys.
                 Me.o_stoarage.set_byte(0, "124", 4, False)

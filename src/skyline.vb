@@ -41,12 +41,10 @@
 
             Case 3011
                 Me.o_stoarage.load_standard(Application.StartupPath + "\OBDAVIO Geraete\SKYLINE\skyline.eep", Application.StartupPath + "\OBDAVIO Geraete\SKYLINE\skyline2.eep", Application.StartupPath + "\OBDAVIO Geraete\SKYLINE\skyline2.eep", Application.StartupPath + "\OBDAVIO Geraete\SKYLINE\skyline2.eep", "leer", "leer", "leer", "leer", "leer", "leer")
-                Exit Select
 
             Case 3012
                 ' Only the first file differs from variant 3011.
                 Me.o_stoarage.load_standard(Application.StartupPath + "\OBDAVIO Geraete\SKYLINE\skyline3012.eep", Application.StartupPath + "\OBDAVIO Geraete\SKYLINE\skyline2.eep", Application.StartupPath + "\OBDAVIO Geraete\SKYLINE\skyline2.eep", Application.StartupPath + "\OBDAVIO Geraete\SKYLINE\skyline2.eep", "leer", "leer", "leer", "leer", "leer", "leer")
-                Exit Select
 
 
         End Select
