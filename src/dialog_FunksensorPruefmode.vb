@@ -10,7 +10,7 @@ Public Class dialog_FunksensorPruefmode
     Private getfunkfingerprotokoll1 As Boolean = False : Private getfunkfingerprotokoll2 As Boolean = False : Private getfunkfingerprotokoll3 As Boolean = False : Private getfunkfingerprotokoll4 As Boolean = False
     Public funkfingerprotokoll As String = ""
     Private protokoll1 As String : Private protokoll2 As String : Private protokoll3 As String : Private protokoll4 As String
-    Private asiambus As Object = False
+    Private asiambus As Boolean = False
     Private fehler As String = ""
     ''' <summary>
     ''' Runs on the serial port's worker thread; the flags and strings it sets are read by Timer1 on
@@ -18,20 +18,20 @@ Public Class dialog_FunksensorPruefmode
     ''' </summary>
     Private Sub SP_Testing_DataReceived(ByVal sender As Object, ByVal e As System.IO.Ports.SerialDataReceivedEventArgs) Handles SP_Testing.DataReceived
 
-        Dim tastencanandreader As Byte
+        Dim zeichen As Byte
         Dim Data As String = ""
 
         Try
             While (SP_Testing.BytesToRead > 0)
-                tastencanandreader = SP_Testing.ReadByte
+                zeichen = SP_Testing.ReadByte
                 ' Frame: byte 1 starts, bytes 32 to 70 are collected, byte 4 ends. Other bytes are
                 ' dropped.
-                Select Case tastencanandreader
+                Select Case zeichen
                     Case 1
                         Data = ""
                         Thread.Sleep(100)
                     Case 32 To 70
-                        Data &= Chr(tastencanandreader)
+                        Data &= Chr(zeichen)
                     Case 4
                         ' Reply to the mode command sent in Load; Load checks it after its 500 ms
                         ' wait.
@@ -89,7 +89,7 @@ Public Class dialog_FunksensorPruefmode
         Me.Close()
     End Sub
 
-    Private Sub dialog_tastenpruefmodus_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub dialog_FunksensorPruefmode_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         cancel_button.Text = set_string(8, "Abbrechen")
         ProgressBar1.Value = 0
         ' Serial padded to five hex digits, e.g. 300 gives "0012C"; longer values keep the last
@@ -125,7 +125,7 @@ Public Class dialog_FunksensorPruefmode
         End If
     End Sub
 
-    Private Sub dialog_tastenpruefmodus_FormClosing(sender As Object, e As FormClosingEventArgs) Handles MyBase.FormClosing
+    Private Sub dialog_FunksensorPruefmode_FormClosing(sender As Object, e As FormClosingEventArgs) Handles MyBase.FormClosing
         If SP_Testing.IsOpen Then
             ' Sent only while the port is open.
             SP_Testing.Write(Chr(1) & " " & "6" & "FFFFF" & "CC" & Chr(4))

@@ -101,7 +101,7 @@ Public Class dialog_add_amiModul
                     projekt.geraeteliste.Add(NEWAMI10410, Seriennummer1.Text)
                     NEWAMI10410.standard()
                     NEWAMI10410.serialnumber = Seriennummer1.Text
-                    NEWAMI10410.o_stoarage.Status = Microsoft.VisualBasic.Chr(97)
+                    NEWAMI10410.o_stoarage.Status = "a"
                     NEWAMI10410.erkannt = True
                 Case "AMI11603"
                     ' Only one display module is allowed per owner. A second one is refused and
@@ -111,7 +111,7 @@ Public Class dialog_add_amiModul
                         projekt.geraeteliste.Add(NEWAMI11603, Seriennummer1.Text)
                         NEWAMI11603.standard()
                         NEWAMI11603.serialnumber = Seriennummer1.Text
-                        NEWAMI11603.o_stoarage.Status = Microsoft.VisualBasic.Chr(97)
+                        NEWAMI11603.o_stoarage.Status = "a"
                         NEWAMI11603.erkannt = True
                     Else
                         MessageBox.Show("AMI11603 " + set_string(1464, "bereits vorhanden"))
@@ -168,7 +168,7 @@ Public Class dialog_add_amiModul
     End Sub
 
 
-    Private Sub dialog_add_device_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub dialog_add_amiModul_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Close_Button.Text = set_string(8, "Abbrechen")
         Me.Text = set_string(6, "Gerät hinzufügen")
         Label2.Text = set_string(13, "Gerät wählen:")
