@@ -157,17 +157,15 @@ Public Class dialog_add_device
                 is20.erkannt = True
 
             Case "AFP10000"
-                Dim x240plus As New Afp10000Device(gerät)
-                projekt.geraeteliste.Add(x240plus, Seriennummer1.Text)
-                x240plus.standard()
-                x240plus.erkannt = True
+                Dim afp10000 As New Afp10000Device(gerät)
+                projekt.geraeteliste.Add(afp10000, Seriennummer1.Text)
+                afp10000.standard()
+                afp10000.erkannt = True
 
             Case "ASX13001", "ASX13002", "ASX13003", "ASX13004", "ASX13005", "ASX13006"
-                Dim test As String
                 Dim nummer As Int16
-                test = test_string
                 ' The last digit of the ASX1300x name becomes the number, 1 to 6.
-                Select Case test
+                Select Case test_string
                     Case "ASX13001"
                         nummer = 1
                     Case "ASX13002"
@@ -264,10 +262,10 @@ Public Class dialog_add_device
                 tcu2.erkannt = True
 
             Case "CAE1001", "CAE1002", "CAE1003", "Iris 01", "Iris 02", "Iris 03"
-                Dim tcu2 As New IrisDevice(gerät, test_string)
-                projekt.geraeteliste.Add(tcu2, Seriennummer1.Text)
-                tcu2.standard()
-                tcu2.erkannt = True
+                Dim iris As New IrisDevice(gerät, test_string)
+                projekt.geraeteliste.Add(iris, Seriennummer1.Text)
+                iris.standard()
+                iris.erkannt = True
 
             Case "TCU3", "TKEBMA216"
                 Dim tcu3 As New Tcu3Device(gerät, False, False)
@@ -300,12 +298,10 @@ Public Class dialog_add_device
                 ami11110.erkannt = True
 
             Case "1 Taster Tastenmodul", "2 Taster Tastenmodul", "3 Taster Tastenmodul", "4 Taster Tastenmodul"
-                Dim test As String
                 Dim nummer As Byte
-                test = test_string
                 ' The outer Case admits only the four Taster names, so Case Else is reached only
                 ' for "4 Taster Tastenmodul".
-                Select Case test
+                Select Case test_string
                     Case "1 Taster Tastenmodul"
                         nummer = 1
                     Case "2 Taster Tastenmodul"
@@ -333,11 +329,9 @@ Public Class dialog_add_device
                 ami11200.erkannt = True
 
             Case "ADIT 100", "ADIT 200", "ADIT 1000", "AMI50"
-                Dim test As String
                 Dim nummer As Byte
-                test = test_string
                 ' AMI50 gives 0, ADIT 100 gives 1, ADIT 200 gives 2, and ADIT 1000 gives 3.
-                Select Case test
+                Select Case test_string
                     Case "AMI50"
                         nummer = 0
                     Case "ADIT 100"
@@ -464,12 +458,12 @@ Public Class dialog_add_device
                 ish3030.erkannt = True
 
             Case "ISH3022"
-                Dim ish5030 As New Ish3030Configurator(gerät, 7)
-                projekt.geraeteliste.Add(ish5030, Seriennummer1.Text)
-                ish5030.standard()
-                ish5030.serialnumber = Seriennummer1.Text
-                ish5030.o_stoarage.Status = "a"
-                ish5030.erkannt = True
+                Dim ish3022 As New Ish3030Configurator(gerät, 7)
+                projekt.geraeteliste.Add(ish3022, Seriennummer1.Text)
+                ish3022.standard()
+                ish3022.serialnumber = Seriennummer1.Text
+                ish3022.o_stoarage.Status = "a"
+                ish3022.erkannt = True
 
             Case "TCH50P"
                 Dim tc50p As New Ish3030Configurator(gerät, 4)
@@ -520,12 +514,12 @@ Public Class dialog_add_device
                 tc50.erkannt = True
 
             Case "ISW3340"
-                Dim monwe As New Ish3030Configurator(gerät, 8)
-                projekt.geraeteliste.Add(monwe, Seriennummer1.Text)
-                monwe.standard()
-                monwe.serialnumber = Seriennummer1.Text
-                monwe.o_stoarage.Status = "a"
-                monwe.erkannt = True
+                Dim isw3340 As New Ish3030Configurator(gerät, 8)
+                projekt.geraeteliste.Add(isw3340, Seriennummer1.Text)
+                isw3340.standard()
+                isw3340.serialnumber = Seriennummer1.Text
+                isw3340.o_stoarage.Status = "a"
+                isw3340.erkannt = True
 
 
             Case "TTN/TTF"
@@ -613,12 +607,12 @@ Public Class dialog_add_device
                     Case "IVW7520"
                         nummer = 15
                 End Select
-                Dim skytcs As New IndoorStation5x10(gerät, nummer)
-                projekt.geraeteliste.Add(skytcs, Seriennummer1.Text)
-                skytcs.standard()
-                skytcs.serialnumber = Seriennummer1.Text
-                skytcs.o_stoarage.Status = "a"
-                skytcs.erkannt = True
+                Dim isw5x10 As New IndoorStation5x10(gerät, nummer)
+                projekt.geraeteliste.Add(isw5x10, Seriennummer1.Text)
+                isw5x10.standard()
+                isw5x10.serialnumber = Seriennummer1.Text
+                isw5x10.o_stoarage.Status = "a"
+                isw5x10.erkannt = True
 
             Case "skyline plus", "skyline/Aldup"
                 Dim nummer As Int16
@@ -1019,12 +1013,10 @@ Public Class dialog_add_device
                 fvm1000.erkannt = True
 
             Case "TKI12 Typ 4", "TKI12 Typ 16", "TKI12 Typ 32", "TKI12 Typ 64", "TKID12"
-                Dim test As String
                 Dim nummer As Int32
-                test = test_string
                 ' Typ 4, 16, 32 and 64 map to 0 to 3, and TKID12 maps to 4. The TKTI02REG case
                 ' below uses the same index for the same Typ.
-                Select Case test
+                Select Case test_string
                     Case "TKI12 Typ 4"
                         nummer = 0
                     Case "TKI12 Typ 16"
@@ -1045,10 +1037,8 @@ Public Class dialog_add_device
                 tki.erkannt = True
 
             Case "TKTI02REG Typ 4", "TKTI02REG Typ 16", "TKTI02REG Typ 32", "TKTI02REG Typ 64"
-                Dim test As String
                 Dim nummer As Int32
-                test = test_string
-                Select Case test
+                Select Case test_string
                     Case "TKTI02REG Typ 4"
                         nummer = 0
                     Case "TKTI02REG Typ 16"
@@ -1124,12 +1114,12 @@ Public Class dialog_add_device
                 ami11603.erkannt = True
 
             Case "ADX5"
-                Dim ami11603 As New Adx5Device(gerät)
-                projekt.geraeteliste.Add(ami11603, Seriennummer1.Text)
-                ami11603.standard()
-                ami11603.serialnumber = Seriennummer1.Text
-                ami11603.o_stoarage.Status = "a"
-                ami11603.erkannt = True
+                Dim adx5 As New Adx5Device(gerät)
+                projekt.geraeteliste.Add(adx5, Seriennummer1.Text)
+                adx5.standard()
+                adx5.serialnumber = Seriennummer1.Text
+                adx5.o_stoarage.Status = "a"
+                adx5.erkannt = True
 
             Case "AVA6xxxxx"
                 Dim ava6xxxx As New W2Device(gerät, 0)
@@ -1222,7 +1212,7 @@ Public Class dialog_add_device
     ''' The handler does not test Checked, so it also rebuilds the list when this button is being
     ''' unchecked. ListBox2 is sorted, so the order of the Add calls does not set the display order.
     ''' </summary>
-    Private Sub rb_aussenstation_CheckedCanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles rb_aussenstation.CheckedChanged
+    Private Sub rb_aussenstation_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles rb_aussenstation.CheckedChanged
 
         ListBox2.Items.Clear()
 
@@ -1579,7 +1569,7 @@ Public Class dialog_add_device
         End If
     End Sub
 
-    Private Sub ListBox1_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles lb_projekt.SelectedIndexChanged
+    Private Sub lb_projekt_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles lb_projekt.SelectedIndexChanged
         OK_aktivieren()
     End Sub
 
