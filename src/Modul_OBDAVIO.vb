@@ -390,10 +390,10 @@ Module Modul_OBDAVIO
                         ISH3030.erkannt = True
                     Case "194"
                         device.i_treenode = 0
-                        Dim ASI11000 As New dummy(device, Ivx9001Code)
+                        Dim IVW9030 As New dummy(device, Ivx9001Code)
                         project.geraeteliste.Remove(seriennummer)
-                        project.geraeteliste.Add(ASI11000, seriennummer)
-                        ASI11000.erkannt = True
+                        project.geraeteliste.Add(IVW9030, seriennummer)
+                        IVW9030.erkannt = True
                         '==PDT/04 ==================================================================
                     Case "400" 'PDT-Main
                         Dim pdt As New E60Device(device)
@@ -766,13 +766,13 @@ Module Modul_OBDAVIO
                         ' The module number is the third character plus one: "D02" gives 3, so
                         ' "D00" to "D03" map to 1 to 4. The last argument is 0 here and 1 for the
                         ' "D1x" codes.
-                        Dim TCKE3 As New KeyButtonModule1090x(device, CShort(CDbl(Kennung.Substring(2, 1)) + 1), 0)
+                        Dim TCKE3 As New KeyButtonModule1090x(device, CShort(Kennung.Substring(2, 1)) + 1, 0)
                         project.geraeteliste.Remove(seriennummer)
                         project.geraeteliste.Add(TCKE3, seriennummer)
                         TCKE3.erkannt = True
 
                     Case "D10", "D11", "D12", "D13" 'AMI11000-1 .. 4'
-                        Dim TCKE3 As New KeyButtonModule1090x(device, CShort(CDbl(Kennung.Substring(2, 1)) + 1), 1)
+                        Dim TCKE3 As New KeyButtonModule1090x(device, CShort(Kennung.Substring(2, 1)) + 1, 1)
                         project.geraeteliste.Remove(seriennummer)
                         project.geraeteliste.Add(TCKE3, seriennummer)
                         TCKE3.erkannt = True
@@ -1009,12 +1009,12 @@ Module Modul_OBDAVIO
                         project.geraeteliste.Add(bre2, seriennummer)
                         bre2.erkannt = True
                     Case "500"
-                        Dim tre2_eb As String = Tre2Code
+                        Dim tre2_name As String = Tre2Code
                         ' With settings version 2, codes "500" and "510" both get the name
                         ' "TKTR24U". They are then only distinguishable by the object's other
                         ' data.
-                        If My.Settings.version = 2 Then tre2_eb = "TKTR24U"
-                        Dim tre2 As New Tre2Device(device, tre2_eb)
+                        If My.Settings.version = 2 Then tre2_name = "TKTR24U"
+                        Dim tre2 As New Tre2Device(device, tre2_name)
                         project.geraeteliste.Remove(seriennummer)
                         project.geraeteliste.Add(tre2, seriennummer)
                         tre2.erkannt = True
@@ -1388,8 +1388,8 @@ Module Modul_OBDAVIO
     ''' other string, including "", "1" or "00000", return "F"c. Pad shorter bit strings to four
     ''' characters first.
     ''' </summary>
-    Public Function bin2hex(ByVal l_hex As String) As Char
-        Select Case l_hex
+    Public Function bin2hex(ByVal l_bin As String) As Char
+        Select Case l_bin
             Case "0000"
                 Return "0"c
             Case "0001"
